@@ -6,47 +6,11 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class emr_gynaecology_aspx
         Inherits Global.EMR_Gynaecology
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
-
-        ''' <summary>
-        ''' These fields are assigned inside the builder methods. The ones inside UpdatePanel2 stay
-        ''' Nothing until its template is instantiated.
-        ''' </summary>
-        Protected WithEvents ScriptManager1 As ScriptManager
-        Protected WithEvents updateProgress1 As UpdateProgress
-        Protected WithEvents hidOPNKey As HtmlInputHidden
-        Protected WithEvents txtBreast As HtmlTextArea
-        Protected WithEvents txtPerabdomen As HtmlTextArea
-        Protected WithEvents rdoSUIPresent As HtmlInputRadioButton
-        Protected WithEvents rdoSUIAbsent As HtmlInputRadioButton
-        Protected WithEvents txtVulva As HtmlTextArea
-        Protected WithEvents txtVigina As HtmlTextArea
-        Protected WithEvents txtPerspeculam As HtmlTextArea
-        Protected WithEvents txtPerViginalExam As HtmlTextArea
-        Protected WithEvents txtForcines As HtmlTextArea
-        Protected WithEvents txtDiagnosis As HtmlTextArea
-        Protected WithEvents txtSpecialcomments As HtmlTextArea
-        Protected WithEvents txtAdvice As HtmlTextArea
-        Protected WithEvents txtFollowup As HtmlTextArea
-        Protected WithEvents chkWellBuilt As HtmlInputCheckBox
-        Protected WithEvents chkUnderWeight As HtmlInputCheckBox
-        Protected WithEvents chkOverWeight As HtmlInputCheckBox
-        Protected WithEvents chkObese As HtmlInputCheckBox
-        Protected WithEvents chkMorbidObese As HtmlInputCheckBox
-        Protected WithEvents chkDiabeticDiet As HtmlInputCheckBox
-        Protected WithEvents chkIronRich As HtmlInputCheckBox
-        Protected WithEvents chkHighProtein As HtmlInputCheckBox
-        Protected WithEvents chkRenalDiet As HtmlInputCheckBox
-        Protected WithEvents chkHighSodium As HtmlInputCheckBox
-        Protected WithEvents chkLowCholestrol As HtmlInputCheckBox
-        Protected WithEvents chkLowPurine As HtmlInputCheckBox
-        Protected WithEvents chkPCOS As HtmlInputCheckBox
-        Protected WithEvents btSave As Button
-        Protected WithEvents UpdatePanel2 As UpdatePanel
-        Protected WithEvents form1 As HtmlForm
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Public Sub New()

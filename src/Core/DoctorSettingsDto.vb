@@ -1,0 +1,5 @@
+Namespace Cylaza.Mediware.CAS.Core
+    Public Class DoctorSettingsDto
+        Public Property DepartmentCode As String
+    End Class
+End Namespace
