@@ -14,17 +14,17 @@ CREATE TABLE IF NOT EXISTS op_consultation (
     user_code  varchar(20)
 );
 
--- The gynaecology notes of a consultation: text fields, SUI 'A'/'P', the rest 'Y'/'N'.
+-- The gynaecology notes of a consultation: the text fields, SUI 'A' or 'P', the rest 'Y' or 'N'.
 CREATE TABLE IF NOT EXISTS anc_gynaecology (
     opn_key bigint PRIMARY KEY REFERENCES op_consultation,
-    anc_gynbreast text, anc_gynperabdomen text, anc_gynsui varchar(1), anc_gynvulva text,
+    anc_gynbreast text, anc_gynperabdomen text, anc_gynsui text, anc_gynvulva text,
     anc_gynvagina text, anc_gynspeculaum text, anc_gynviginalexam text, anc_gynforcines text,
     anc_gyndiagnosis text, anc_gynspcomments text, anc_gynadvice text, anc_gynfollowup text,
-    anc_gynwellbuilt varchar(1), anc_gynunderweight varchar(1), anc_gynoverweight varchar(1),
-    anc_gynobese varchar(1), anc_gynmorbidobese varchar(1), anc_gyndiabeticdiet varchar(1),
-    anc_gynironrich varchar(1), anc_gynhighprotein varchar(1), anc_gynrenaldiet varchar(1),
-    anc_gynhighsodium varchar(1), anc_gynlowfat varchar(1), anc_gynlowpurine varchar(1),
-    anc_gynpcodiet varchar(1)
+    anc_gynwellbuilt text, anc_gynunderweight text, anc_gynoverweight text,
+    anc_gynobese text, anc_gynmorbidobese text, anc_gyndiabeticdiet text,
+    anc_gynironrich text, anc_gynhighprotein text, anc_gynrenaldiet text,
+    anc_gynhighsodium text, anc_gynlowfat text, anc_gynlowpurine text,
+    anc_gynpcodiet text
 );
 
 -- Two doctors of one gynaecology department, for the README's example.
