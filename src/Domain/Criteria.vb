@@ -1,7 +1,7 @@
 Namespace Cylaza.Mediware.CAS.Domain
     ''' <summary>Conditions on the columns of a table, each "column operator value", joined with AND.</summary>
     Public Class Criteria
-        Friend ReadOnly Conditions As New List(Of Tuple(Of String, String, Object))
+        Private ReadOnly Conditions As New List(Of Tuple(Of String, String, Object))
 
         ''' <param name="join">The page passes it empty; every condition is joined with AND.</param>
         Public Sub Add(column As String, [operator] As String, value As Object, join As String)
