@@ -64,6 +64,7 @@ Partial Class EMR_Gynaecology
             End If
         Catch ex As Exception
             objGenFn.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            objGenFn.RunScript(Me, "ShowError('Error','Failed to save');", False)
         End Try
     End Sub
     Sub LoadGynaecology()
@@ -207,6 +208,7 @@ Partial Class EMR_Gynaecology
             End If
         Catch ex As Exception
             objGenFn.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            objGenFn.RunScript(Me, "ShowError('Error','Failed to load');", False)
         End Try
     End Sub
 End Class

@@ -97,11 +97,11 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Sub Save_WithAnInvalidVisitDate_SavesNothing_AndWritesTheLog()
+    Sub Save_WithAnInvalidVisitDate_SavesNothing_ShowsTheError_AndWritesTheLog()
         Dim visit As String = NewVisit()
         Dim url As String = PageUrl("T1", visit, "31/02/2026")
         Dim answer As String = Save(SignedIn(), url, New Dictionary(Of String, String) From {{"txtBreast", "not saved"}})
-        Assert.DoesNotContain("ShowError", answer)
+        Assert.Contains("ShowError('Error','Failed to save');", answer)
         Assert.Equal(0L, Execute("SELECT count(*) FROM op_consultation WHERE visit_no = @p0", visit))
         Dim folder As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Do Until Directory.Exists(Path.Combine(folder.FullName, "src", "App_Data"))
