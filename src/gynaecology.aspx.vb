@@ -119,13 +119,13 @@ Partial Class EMR_Gynaecology
                     Dim criteria As New Criteria
                     Dim dtDoctor As New DataTable
                     criteria.Add("DP_CODE", "=", objDtoeDoctorSettings.DepartmentCode, "")
-                    Dim HOCode As String = ""
+                    Dim doctorCodes As String = ""
                     dtDoctor = doctorBLL.RetrieveAsDt(criteria, Session("HoCode"))
                     For Each dtRow As DataRow In dtDoctor.Rows
-                        If HOCode <> "" Then HOCode &= "','"
-                        HOCode &= dtRow("DoCode")
+                        If doctorCodes <> "" Then doctorCodes &= "','"
+                        doctorCodes &= dtRow("DoCode")
                     Next
-                    opconsuldto = objOpdBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), HOCode, "Y")
+                    opconsuldto = objOpdBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), doctorCodes, "Y")
                     If opconsuldto.OpnKey > 0 Then
                         dt = objAntenatal.LoadAntenatalNotes(opconsuldto.OpnKey, "", "", DateTime.MinValue, DateTime.MinValue, "")
                         If dt.Rows.Count > 0 Then
@@ -166,13 +166,13 @@ Partial Class EMR_Gynaecology
                 Dim criteria As New Criteria
                 Dim dtDoctor As New DataTable
                 criteria.Add("DP_CODE", "=", objDtoeDoctorSettings.DepartmentCode, "")
-                Dim HOCode As String = ""
+                Dim doctorCodes As String = ""
                 dtDoctor = doctorBLL.RetrieveAsDt(criteria, Session("HoCode"))
                 For Each dtRow As DataRow In dtDoctor.Rows
-                    If HOCode <> "" Then HOCode &= "','"
-                    HOCode &= dtRow("DoCode")
+                    If doctorCodes <> "" Then doctorCodes &= "','"
+                    doctorCodes &= dtRow("DoCode")
                 Next
-                opconsuldto = objOpdBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), HOCode, "Y")
+                opconsuldto = objOpdBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), doctorCodes, "Y")
                 If opconsuldto.OpnKey > 0 Then
                     dt = objAntenatal.LoadAntenatalNotes(opconsuldto.OpnKey, "", "", DateTime.MinValue, DateTime.MinValue, "")
                     If dt.Rows.Count > 0 Then
