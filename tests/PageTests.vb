@@ -1,4 +1,4 @@
-''' <summary>The five jobs, through the page as ./start serves it (SITE_URL, else 127.0.0.1:8080).</summary>
+''' <summary>Signing in, opening and saving, through the page as ./start serves it (SITE_URL, else 127.0.0.1:8080).</summary>
 Public Class PageTests
     Private Shared ReadOnly Site As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080")
 

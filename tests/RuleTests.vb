@@ -1,4 +1,4 @@
-''' <summary>The rules of the business classes that the jobs rest on, in-process against PostgreSQL.</summary>
+''' <summary>The rules of the business classes that the page rests on, in-process against PostgreSQL.</summary>
 Public Class RuleTests
     <Fact>
     Sub GetOpConsultation_TakesOneCodeOrACodeList_AndGivesKeyZeroWhenNone()

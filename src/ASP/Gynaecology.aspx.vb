@@ -191,7 +191,7 @@ Namespace ASP
             ' ID and data-templtype.
             CType(__ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea Dictionary EnableTemplate EMRTemplate")
             ' The class list and data-templtype are rendered unchanged. data-templtype is the only
-            ' attribute that tells these text areas apart apart from the ID, so any script
+            ' attribute that tells these text areas apart besides the ID, so any script
             ' selecting on it depends on these exact strings.
             CType(__ctrl, IAttributeAccessor).SetAttribute("data-templtype", "BREATEXAM")
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
