@@ -9,15 +9,10 @@ Module TestData
                 " ('T3', 'TGYN', 'THO2'), ('T4', 'TENT', 'THO') ON CONFLICT (do_code) DO NOTHING")
     End Sub
 
+    ''' <summary>Runs <paramref name="sql"/> through the app's own Database module; the first column of the first row.</summary>
     Function Execute(sql As String, ParamArray values() As Object) As Object
-        Using connection As New NpgsqlConnection(ConfigurationManager.ConnectionStrings("EMR").ConnectionString)
-            connection.Open()
-            Using cmd As New NpgsqlCommand(sql, connection)
-                For i As Integer = 0 To values.Length - 1
-                    cmd.Parameters.AddWithValue("p" & i, values(i))
-                Next
-                Return cmd.ExecuteScalar()
-            End Using
+        Using connection As NpgsqlConnection = Database.Open(), cmd As NpgsqlCommand = Database.Command(connection, sql, values)
+            Return cmd.ExecuteScalar()
         End Using
     End Function
 
